@@ -15,7 +15,7 @@ Module mdlHighlighting
         ' Colour table index 3 is blue (API names) and 4 is green (comments); the leading ";"
         ' makes index 0 the default colour.
         Dim sRTFStart As String = "{\rtf1\ansi\ansicpg1252\deff0\deflang1031{\fonttbl{\f0\fnil\fcharset0 Lucida Console;}}" & vbCrLf & "{\colortbl ;\red0\green0\blue0;\red255\green0\blue0;\red0\green0\blue255;\red0\green128\blue0;\red255\green165\blue0;}"
-        sResetFont = "\plain\f2\fs20 "
+        sResetFont = "\plain\f2\fs20\cf0 "
         sLinebreak = "\deflang1031\pard"
         sEnd = "}"
         HighlightWholeText = rtb
@@ -44,10 +44,10 @@ Module mdlHighlighting
                         ' Earlier colour tags inside the comment are stripped so API names within
                         ' it stay green.
                         HighlightWholeText = HighlightWholeText.Substring(0, i) & sResetFont & "\cf4 " + HighlightWholeText.Substring(i, (ix - i)).Replace(sResetFont & "\cf2 ", "").Replace(sResetFont & "\cf3 ", "").Replace(sResetFont & "\cf5 ", "").Replace(sResetFont, "") & sResetFont & HighlightWholeText.Substring(ix, HighlightWholeText.Length - ix)
-                        ' 22 skips the inserted "\plain\f2\fs20 " (15 chars) and "\cf4 " (5) plus
+                        ' 26 skips the inserted "\plain\f2\fs20\cf0 " (19 chars) and "\cf4 " (5) plus
                         ' the "//" itself (2), so the next search starts after this comment's
                         ' opening.
-                        i = i + 22
+                        i = i + 26
                     End If
                 End While
             End If
@@ -66,7 +66,7 @@ Module mdlHighlighting
 
                     If (i1 < ix1) Then
                         HighlightWholeText = HighlightWholeText.Substring(0, i1) & sResetFont & "\cf4 " + HighlightWholeText.Substring(i1, (ix1 - (i1 - 2))).Replace(sResetFont & "\cf2 ", "").Replace(sResetFont & "\cf3 ", "").Replace(sResetFont & "\cf5 ", "").Replace(sResetFont, "") & sResetFont & HighlightWholeText.Substring(ix1 + 2, HighlightWholeText.Length - (ix1 + 2))
-                        i1 = i1 + 22
+                        i1 = i1 + 26
                     End If
                 End While
 
