@@ -80,7 +80,7 @@ Public Class frmMain
                 Application.DoEvents()
 
                 'Datei einlesen
-                Dim fs As New IO.FileStream(.FileName, IO.FileMode.Open)
+                Dim fs As New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 Dim sr As New IO.StreamReader(fs)
                 Dim tmp As String = sr.ReadToEnd()
 

@@ -4,7 +4,7 @@ Imports System.IO
 Module mdlHighlighting
     Public Function HighlightWholeText(ByVal rtb As String) As String
         Dim APIlist As New ArrayList
-        Dim cFile As New FileStream(Application.StartupPath & "\CSharplist.api", FileMode.Open)
+        Dim cFile As New FileStream(Application.StartupPath & "\CSharplist.api", FileMode.Open, FileAccess.Read)
         Dim cReader As New StreamReader(cFile)
         Do
             APIlist.Add(cReader.ReadLine.Trim)
@@ -36,7 +36,7 @@ Module mdlHighlighting
 
             'Search for any text which is contained in single-line comments (//) and highligt them in green
             If Not (HighlightWholeText.LastIndexOf("//") < 0) Then
-                While i < HighlightWholeText.LastIndexOf("//")
+                While i <= HighlightWholeText.LastIndexOf("//")
                     i = HighlightWholeText.IndexOf("//", i)
                     ix = HighlightWholeText.IndexOf(vbCrLf, i)
                     If ix < 0 Then ix = HighlightWholeText.Length

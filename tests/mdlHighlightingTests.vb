@@ -5,6 +5,11 @@ Public Class mdlHighlightingTests
     <Fact>
     Public Sub ListedNameIsBlueAndTextAfterItIsDefault()
         Assert.Contains(Reset & "\cf3 int" & Reset & " x", HighlightWholeText("int x"))
+
+        ' The list is still read while another reader holds it open.
+        Using held As New IO.FileStream(Application.StartupPath & "/CSharplist.api", IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            Assert.Contains("\cf3 int", HighlightWholeText("int x"))
+        End Using
     End Sub
 
     <Fact>
@@ -12,6 +17,7 @@ Public Class mdlHighlightingTests
         Dim line As String = HighlightWholeText("a // int" & vbCrLf & "b")
         Assert.Contains(Reset & "\cf4 // int" & Reset, line)
         Assert.DoesNotContain("\cf3", line)
+        Assert.Contains(Reset & "\cf4 // int", HighlightWholeText("// int"))
 
         Dim block As String = HighlightWholeText("/* int" & vbCrLf & "x */ y")
         Assert.Contains(Reset & "\cf4 /* int", block)
