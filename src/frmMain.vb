@@ -82,10 +82,10 @@ Public Class frmMain
                 'Datei einlesen
                 Dim fs As New IO.FileStream(.FileName, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.ReadWrite)
                 Dim sr As New IO.StreamReader(fs)
-                Dim tmp As String = sr.ReadToEnd()
+                Dim sText As String = sr.ReadToEnd()
 
                 'Text formatieren und einfügen
-                txtMain.Rtf = HighlightWholeText(tmp)
+                txtMain.Rtf = HighlightWholeText(sText)
 
                 'Datei ordentlich abschließen
                 fs.Close()

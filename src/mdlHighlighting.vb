@@ -2,7 +2,7 @@ Imports System.Text.RegularExpressions
 Imports System.IO
 
 Module mdlHighlighting
-    Public Function HighlightWholeText(ByVal rtb As String) As String
+    Public Function HighlightWholeText(ByVal sText As String) As String
         Dim APIlist As New ArrayList
         Dim cFile As New FileStream(Application.StartupPath & "\CSharplist.api", FileMode.Open, FileAccess.Read)
         Dim cReader As New StreamReader(cFile)
@@ -18,7 +18,7 @@ Module mdlHighlighting
         sResetFont = "\plain\f2\fs20\cf0 "
         sLinebreak = "\deflang1031\pard"
         sEnd = "}"
-        HighlightWholeText = rtb
+        HighlightWholeText = sText
         sStart = "\par "
 
         ' Null or empty input is returned as is, without an RTF header.
